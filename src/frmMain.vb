@@ -252,12 +252,23 @@ Partial Public Class frmMain
         Dim str As String
         ' The shell opens the default mail client with the subject filled in.
         str = "mailto:author@mail.example?subject=ProblemsProgram"
-        System.Diagnostics.Process.Start(str)
+        Call OpenUrl(str)
 
     End Sub
 
     Private Sub lblSite_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSite.LinkClicked
-        System.Diagnostics.Process.Start("http://program-site.example")
+        Call OpenUrl("http://program-site.example")
+    End Sub
+
+    ''' <summary>
+    ''' Hands url to the shell. Where the shell can't open it (Mono on Linux), xdg-open gets it.
+    ''' </summary>
+    Sub OpenUrl(ByVal url As String)
+        Try
+            System.Diagnostics.Process.Start(url)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", url)
+        End Try
     End Sub
 
 End Class
