@@ -250,7 +250,7 @@ Partial Public Class frmMain
 
     Private Sub lnkMail_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMail.LinkClicked
         Dim str As String
-        ' The shell opens the default mail client with the subject filled in.
+        ' The shell, or xdg-open where it can't, opens the default mail client with the subject filled in.
         str = "mailto:author@mail.example?subject=ProblemsProgram"
         Call OpenUrl(str)
 
