@@ -26,7 +26,7 @@ Partial Public Class frmMain
     ''' </summary>
     Dim endflag As Boolean
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         picProgIco.BackgroundImageLayout = ImageLayout.Stretch
         picProgIco.BackgroundImage = Icon.ExtractAssociatedIcon(Application.ExecutablePath).ToBitmap
         Icon = Icon.ExtractAssociatedIcon(Application.ExecutablePath)
