@@ -249,11 +249,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub lnkMail_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMail.LinkClicked
-        Dim str As String
         ' The shell, or xdg-open where it can't, opens the default mail client with the subject filled in.
-        str = "mailto:author@mail.example?subject=ProblemsProgram"
-        Call OpenUrl(str)
-
+        Call OpenUrl("mailto:author@mail.example?subject=ProblemsProgram")
     End Sub
 
     Private Sub lblSite_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSite.LinkClicked
