@@ -33,7 +33,7 @@ Partial Public Class frmMain
     Friend WithEvents lblAboutProg As System.Windows.Forms.Label
     Friend WithEvents lblCoperight As System.Windows.Forms.Label
     Friend WithEvents lnkMail As System.Windows.Forms.LinkLabel
-    Friend WithEvents lblSite As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkSite As System.Windows.Forms.LinkLabel
     Friend WithEvents picProgIco As System.Windows.Forms.PictureBox
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.lblTitle = New System.Windows.Forms.Label()
@@ -46,7 +46,7 @@ Partial Public Class frmMain
         Me.cmdNew = New System.Windows.Forms.Button()
         Me.txtNum = New System.Windows.Forms.TextBox()
         Me.fraAbout = New System.Windows.Forms.GroupBox()
-        Me.lblSite = New System.Windows.Forms.LinkLabel()
+        Me.lnkSite = New System.Windows.Forms.LinkLabel()
         Me.lnkMail = New System.Windows.Forms.LinkLabel()
         Me.lblCoperight = New System.Windows.Forms.Label()
         Me.picProgIco = New System.Windows.Forms.PictureBox()
@@ -149,7 +149,7 @@ Partial Public Class frmMain
         Me.fraAbout.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.fraAbout.Controls.Add(Me.lblSite)
+        Me.fraAbout.Controls.Add(Me.lnkSite)
         Me.fraAbout.Controls.Add(Me.lnkMail)
         Me.fraAbout.Controls.Add(Me.lblCoperight)
         Me.fraAbout.Controls.Add(Me.picProgIco)
@@ -164,15 +164,15 @@ Partial Public Class frmMain
         Me.fraAbout.Text = "О программе"
         Me.fraAbout.Visible = False
         '
-        'lblSite
+        'lnkSite
         '
-        Me.lblSite.AutoSize = True
-        Me.lblSite.Location = New System.Drawing.Point(232, 114)
-        Me.lblSite.Name = "lblSite"
-        Me.lblSite.Size = New System.Drawing.Size(101, 13)
-        Me.lblSite.TabIndex = 5
-        Me.lblSite.TabStop = True
-        Me.lblSite.Text = "program-site.example"
+        Me.lnkSite.AutoSize = True
+        Me.lnkSite.Location = New System.Drawing.Point(232, 114)
+        Me.lnkSite.Name = "lnkSite"
+        Me.lnkSite.Size = New System.Drawing.Size(101, 13)
+        Me.lnkSite.TabIndex = 5
+        Me.lnkSite.TabStop = True
+        Me.lnkSite.Text = "program-site.example"
         '
         'lnkMail
         '

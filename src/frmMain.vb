@@ -253,7 +253,7 @@ Partial Public Class frmMain
         Call OpenUrl("mailto:author@mail.example?subject=ProblemsProgram")
     End Sub
 
-    Private Sub lblSite_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSite.LinkClicked
+    Private Sub lnkSite_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSite.LinkClicked
         Call OpenUrl("http://program-site.example")
     End Sub
 

@@ -102,7 +102,7 @@ Public Class FrmMainTests
     ''' </summary>
     <Theory>
     <InlineData("lnkMail", "mailto:author@mail.example?subject=ProblemsProgram")>
-    <InlineData("lblSite", "http://program-site.example")>
+    <InlineData("lnkSite", "http://program-site.example")>
     Public Sub LinkHandsItsUrlToTheDesktop(ByVal name As String, ByVal url As String)
         Dim log = IO.Path.GetTempFileName()
         Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
